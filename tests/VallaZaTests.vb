@@ -86,10 +86,11 @@ Public Class VallaZaTests
     End Sub
 
     <Fact>
-    Public Sub StartWithNoSchoolSaysSoAndCopiesNothing()
+    Public Sub StartWithNoSchoolOrAMissingOneSaysSoAndCopiesNothing()
         AddFile(Path.Combine(Schools, "Oak", "oak.dat"), "oak")
 
         Assert.Equal("No School", Answer(Sub() Launcher.CopyFiles("", Nothing)))
+        Assert.Equal("Copy Files", Answer(Sub() Launcher.CopyFiles("Gone", Nothing)))
         Assert.Empty(Directory.GetFileSystemEntries(Zalnevel))
     End Sub
 
