@@ -26,7 +26,7 @@ Partial Class FrmNewMain
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.LinkLabel1 = New System.Windows.Forms.LinkLabel()
-        Me.CustomButton3 = New VallaZa.CustomButton()
+        Me.BtnStart = New VallaZa.CustomButton()
         Me.BtnUpdate = New VallaZa.CustomButton()
         Me.FkPanel1 = New VallaZa.fkPanel()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
@@ -76,25 +76,25 @@ Partial Class FrmNewMain
         Me.LinkLabel1.TabStop = True
         Me.LinkLabel1.Text = "Zalnevel Software"
         '
-        'CustomButton3
+        'BtnStart
         '
-        Me.CustomButton3.Anchor = System.Windows.Forms.AnchorStyles.None
-        Me.CustomButton3.BackColor = System.Drawing.Color.Transparent
-        Me.CustomButton3.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(2, Byte), Integer), CType(CType(87, Byte), Integer), CType(CType(131, Byte), Integer))
-        Me.CustomButton3.FlatAppearance.BorderSize = 2
-        Me.CustomButton3.FlatAppearance.MouseDownBackColor = System.Drawing.Color.FromArgb(CType(CType(51, Byte), Integer), CType(CType(153, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.CustomButton3.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(2, Byte), Integer), CType(CType(87, Byte), Integer), CType(CType(131, Byte), Integer))
-        Me.CustomButton3.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.CustomButton3.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.CustomButton3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(2, Byte), Integer), CType(CType(87, Byte), Integer), CType(CType(131, Byte), Integer))
-        Me.CustomButton3.Image2 = Nothing
-        Me.CustomButton3.Location = New System.Drawing.Point(172, 203)
-        Me.CustomButton3.Name = "CustomButton3"
-        Me.CustomButton3.Size = New System.Drawing.Size(331, 53)
-        Me.CustomButton3.TabIndex = 0
-        Me.CustomButton3.TabStop = False
-        Me.CustomButton3.Text = "Start Zalnevel"
-        Me.CustomButton3.UseVisualStyleBackColor = False
+        Me.BtnStart.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.BtnStart.BackColor = System.Drawing.Color.Transparent
+        Me.BtnStart.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(2, Byte), Integer), CType(CType(87, Byte), Integer), CType(CType(131, Byte), Integer))
+        Me.BtnStart.FlatAppearance.BorderSize = 2
+        Me.BtnStart.FlatAppearance.MouseDownBackColor = System.Drawing.Color.FromArgb(CType(CType(51, Byte), Integer), CType(CType(153, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.BtnStart.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(2, Byte), Integer), CType(CType(87, Byte), Integer), CType(CType(131, Byte), Integer))
+        Me.BtnStart.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.BtnStart.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnStart.ForeColor = System.Drawing.Color.FromArgb(CType(CType(2, Byte), Integer), CType(CType(87, Byte), Integer), CType(CType(131, Byte), Integer))
+        Me.BtnStart.Image2 = Nothing
+        Me.BtnStart.Location = New System.Drawing.Point(172, 203)
+        Me.BtnStart.Name = "BtnStart"
+        Me.BtnStart.Size = New System.Drawing.Size(331, 53)
+        Me.BtnStart.TabIndex = 0
+        Me.BtnStart.TabStop = False
+        Me.BtnStart.Text = "Start Zalnevel"
+        Me.BtnStart.UseVisualStyleBackColor = False
         '
         'BtnUpdate
         '
@@ -215,7 +215,7 @@ Partial Class FrmNewMain
         Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.ClientSize = New System.Drawing.Size(556, 341)
         Me.Controls.Add(Me.LinkLabel1)
-        Me.Controls.Add(Me.CustomButton3)
+        Me.Controls.Add(Me.BtnStart)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.BtnUpdate)
@@ -248,6 +248,6 @@ Partial Class FrmNewMain
     Friend WithEvents FkPanel1 As fkPanel
     Friend WithEvents CboFolders As AdvancedComboBox
     Friend WithEvents PictureBox1 As PictureBox
-    Friend WithEvents CustomButton3 As CustomButton
+    Friend WithEvents BtnStart As CustomButton
     Friend WithEvents LinkLabel1 As LinkLabel
 End Class

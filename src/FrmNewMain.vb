@@ -32,7 +32,7 @@ Public Class FrmNewMain
     ''' WM_NCLBUTTONDOWN with HT_CAPTION; Windows then treats it as a title-bar drag and moves the
     ''' window.
     ''' </summary>
-    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+    Private Sub FrmNewMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         If e.Button = MouseButtons.Left Then
             ReleaseCapture()
             SendMessage(Handle, WM_NCLBUTTONDOWN, HT_CAPTION, 0)
@@ -96,7 +96,7 @@ Public Class FrmNewMain
         LinkLabel1.Select()
     End Sub
 
-    Private Sub CustomButton3_Click(sender As Object, e As EventArgs) Handles CustomButton3.Click
+    Private Sub BtnStart_Click(sender As Object, e As EventArgs) Handles BtnStart.Click
         If Launcher.IsZalnevelRunning Then
             MessageBox.Show(Me, "Zalnevel is already running. Please close Zalnevel and try again.", "Zalnevel is running", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
